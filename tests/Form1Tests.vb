@@ -52,4 +52,19 @@ Public Class Form1Tests
             Assert.Contains(form, Application.OpenForms.Cast(Of Form)())
         End Using
     End Sub
+
+    <Fact>
+    Public Sub TheApplicationOpensForm1AndEndsWhenItCloses()
+        Dim app As New Global.WindowsApplication1.My.MyApplication()
+        Dim opened As Form = Nothing
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick, Sub()
+                                       opened = app.OpenForms(0)
+                                       opened.Close()
+                                   End Sub
+            timer.Start()
+            app.Run(New String() {})
+        End Using
+        Assert.IsType(Of Form1)(opened)
+    End Sub
 End Class
